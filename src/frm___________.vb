@@ -186,7 +186,7 @@ Public Class frmВводДоговор
                                 parent_.m_ДаннВТаблицу()
                                 ' This date text has to match how the parent shows the auction
                                 ' date, or the row will not be found.
-                                parent_.m_найтиИндекс("0", "01.01.2008 0:00:00", aukLes)
+                                parent_.m_найтиИндекс("0", "01.01.2008 0:00:00", Me.cmbox_Лесничество.SelectedItem(1).ToString)
                             End If
 
                         Catch ex As Exception

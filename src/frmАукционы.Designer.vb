@@ -25,6 +25,8 @@ Partial Class frmАукционы
         Me.TableLayoutPanel_0_Главная = New System.Windows.Forms.TableLayoutPanel()
         Me.lblCaption = New System.Windows.Forms.Label()
         Me.dgv_Лоты = New System.Windows.Forms.DataGridView()
+        Me.btn_Ввод = New System.Windows.Forms.Button()
+        Me.btn_Редактирование = New System.Windows.Forms.Button()
         Me.TableLayoutPanel_0_Главная.SuspendLayout()
         CType(Me.dgv_Лоты, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -37,6 +39,8 @@ Partial Class frmАукционы
         Me.TableLayoutPanel_0_Главная.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 160.0!))
         Me.TableLayoutPanel_0_Главная.Controls.Add(Me.lblCaption, 0, 0)
         Me.TableLayoutPanel_0_Главная.Controls.Add(Me.dgv_Лоты, 0, 1)
+        Me.TableLayoutPanel_0_Главная.Controls.Add(Me.btn_Ввод, 1, 2)
+        Me.TableLayoutPanel_0_Главная.Controls.Add(Me.btn_Редактирование, 2, 2)
         Me.TableLayoutPanel_0_Главная.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TableLayoutPanel_0_Главная.Location = New System.Drawing.Point(0, 0)
         Me.TableLayoutPanel_0_Главная.Name = "TableLayoutPanel_0_Главная"
@@ -72,6 +76,26 @@ Partial Class frmАукционы
         Me.dgv_Лоты.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgv_Лоты.TabIndex = 0
         '
+        'btn_Ввод
+        '
+        Me.btn_Ввод.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.btn_Ввод.Font = New System.Drawing.Font("Trebuchet MS", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.btn_Ввод.Margin = New System.Windows.Forms.Padding(5)
+        Me.btn_Ввод.Name = "btn_Ввод"
+        Me.btn_Ввод.TabIndex = 1
+        Me.btn_Ввод.Text = "Ввод"
+        Me.btn_Ввод.UseVisualStyleBackColor = True
+        '
+        'btn_Редактирование
+        '
+        Me.btn_Редактирование.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.btn_Редактирование.Font = New System.Drawing.Font("Trebuchet MS", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.btn_Редактирование.Margin = New System.Windows.Forms.Padding(5)
+        Me.btn_Редактирование.Name = "btn_Редактирование"
+        Me.btn_Редактирование.TabIndex = 2
+        Me.btn_Редактирование.Text = "Редактирование"
+        Me.btn_Редактирование.UseVisualStyleBackColor = True
+        '
         'frmАукционы
         '
         Me.ClientSize = New System.Drawing.Size(829, 411)
@@ -86,4 +110,6 @@ Partial Class frmАукционы
     Friend WithEvents TableLayoutPanel_0_Главная As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents lblCaption As System.Windows.Forms.Label
     Friend WithEvents dgv_Лоты As System.Windows.Forms.DataGridView
+    Friend WithEvents btn_Ввод As System.Windows.Forms.Button
+    Friend WithEvents btn_Редактирование As System.Windows.Forms.Button
 End Class

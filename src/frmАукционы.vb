@@ -27,6 +27,34 @@ Public Class frmАукционы
         Me.dgv_Лоты.DataSource = таблица
     End Sub
 
+    ' Ввод нового договора
+    Private Sub btn_Ввод_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Ввод.Click
+        m_ОткрытьДоговор(New frmВводДоговор With {.mode = "new"})
+    End Sub
+
+    ' Редактирование договора текущей строки
+    Private Sub btn_Редактирование_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Редактирование.Click
+        Dim row As DataGridViewRow = Me.dgv_Лоты.CurrentRow
+        If row Is Nothing Then Exit Sub
+        Dim frm As New frmВводДоговор With {.mode = "edit"}
+        frm.aukLes = row.Cells("КодЛесничестваАук").Value
+        frm.aukPer = row.Cells("Период").Value
+        frm.dogCount = row.Cells("Договор_Количество").Value
+        frm.dogSqrl = row.Cells("Площадь_га").Value
+        frm.dogVol1 = row.Cells("Объём").Value
+        frm.dogVol2 = row.Cells("Объём_дровяной").Value
+        frm.dogFee1 = row.Cells("Плата_договор").Value
+        frm.dogFee2 = row.Cells("Плата_ставка").Value
+        m_ОткрытьДоговор(frm)
+    End Sub
+
+    ' Окно договора заменяет главное окно; при закрытии договора главное окно показывается снова
+    Private Sub m_ОткрытьДоговор(ByVal frm As frmВводДоговор)
+        frm.parent_ = Me
+        Me.Hide()
+        frm.Show()
+    End Sub
+
     ' Выделяем строку по номеру аукциона, дате (как она показана в таблице) и лесничеству
     Public Sub m_найтиИндекс(ByVal номер As String, ByVal дата As String, ByVal лесничество As String)
         For Each row As DataGridViewRow In Me.dgv_Лоты.Rows

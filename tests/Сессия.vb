@@ -28,6 +28,24 @@ Module Сессия
         Return форма
     End Function
 
+    ' Окно договора, открытое кнопкой главного окна
+    Public Function m_Договор(ByVal кнопка As Button) As frmВводДоговор
+        кнопка.PerformClick()
+        Return Application.OpenForms.OfType(Of frmВводДоговор).Single
+    End Function
+
+    Public Function m_Сохранить(ByVal договор As frmВводДоговор) As String
+        Return GetType(frmВводДоговор).GetMethod("m_Save", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(договор, Nothing)
+    End Function
+
+    Public Function m_Запрос(ByVal файлБД As String, ByVal sql As String) As String
+        Using connection As New Mono.Data.Sqlite.SqliteConnection("Data Source=" + файлБД)
+            connection.Open()
+            Return String.Join(";", From r As IDataRecord In New Mono.Data.Sqlite.SqliteCommand(sql, connection).ExecuteReader
+                                    Select String.Join("/", Enumerable.Range(0, r.FieldCount).Select(Function(i) r(i))))
+        End Using
+    End Function
+
     Public Function m_Строки(ByVal форма As frmАукционы) As List(Of String)
         Return (From r As DataGridViewRow In форма.dgv_Лоты.Rows
                 Select String.Join("/", r.Cells("Год").Value, r.Cells("Период").Value, r.Cells("КодСубъектаРФ").Value, r.Cells("КодЛесничестваАук").Value)).ToList
