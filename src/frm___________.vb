@@ -49,11 +49,10 @@ Public Class frmВводДоговор
         If mode_ = "edit" Then
             ' Устанавливаем индекс списка
             Dim Индекс As Integer = 0 ' Номер индекса в массиве
-            Dim КодыЛесничеств As List(Of String) = (From r_ In Параметры.ds.Tables("Словарь_Лесничеств_БезВсе") _
-                Where r_.Field(Of String)("КодСубъектаРФ") = Параметры.codeSub _
-                Select r_.Field(Of String)("КодЛесничества")).ToList
-            ' The position found in КодыЛесничеств is used as the combo index. Both lists must
-            ' hold the same districts in the same order.
+            Dim КодыЛесничеств As List(Of String) = (From r_ As DataRowView In cmbox_Лесничество.Items _
+                Select r_.Row.Field(Of String)("КодЛесничества")).ToList
+            ' The position found in КодыЛесничеств is used as the combo index, so the codes are
+            ' read from the combo's own filtered list.
             If cmbox_Лесничество.Items.Count > 1 Then
                 Индекс = IIf(КодыЛесничеств.Contains(aukLes), _
                     КодыЛесничеств.FindIndex(Function(value As String) value = aukLes), 0) ' Возвращаем номер индекса
@@ -170,9 +169,9 @@ Public Class frmВводДоговор
                                     oCommand.CommandText = sqlUpdate
                                     ' The WHERE values come last, matching sqlCheckLot. The period
                                     ' is aukPer, not codePeriod, so the row updated belongs to the
-                                    ' period passed in. The district comes from the current combo
-                                    ' selection.
-                                    m_ЗадатьПараметры(oCommand, Me.txtbox_колвоДог.Text.ToString, Me.txtbox_Площадь.Text.ToString, Объем, Объем_дров, IIf(Me.txtbox_Плата1.Text.ToString = "", 0, Me.txtbox_Плата1.Text.ToString), Плата_лот_дог, Параметры.codeYear, Me.aukPer, Параметры.codeSub, Me.cmbox_Лесничество.SelectedItem(1).ToString, Me.cmbox_Лесничество.SelectedItem(1).ToString)
+                                    ' period passed in. The district is aukLes, the edited row's own,
+                                    ' whatever the combo shows.
+                                    m_ЗадатьПараметры(oCommand, Me.txtbox_колвоДог.Text.ToString, Me.txtbox_Площадь.Text.ToString, Объем, Объем_дров, IIf(Me.txtbox_Плата1.Text.ToString = "", 0, Me.txtbox_Плата1.Text.ToString), Плата_лот_дог, Параметры.codeYear, Me.aukPer, Параметры.codeSub, Me.aukLes, Me.aukLes)
                                 Else
                                     ' Any mode other than "new" or "edit" stops here without
                                     ' writing.
@@ -186,7 +185,7 @@ Public Class frmВводДоговор
                                 parent_.m_ДаннВТаблицу()
                                 ' This date text has to match how the parent shows the auction
                                 ' date, or the row will not be found.
-                                parent_.m_найтиИндекс("0", "01.01.2008 0:00:00", Me.cmbox_Лесничество.SelectedItem(1).ToString)
+                                parent_.m_найтиИндекс("0", "01.01.2008 0:00:00", IIf(mode = "edit", Me.aukLes, Me.cmbox_Лесничество.SelectedItem(1).ToString))
                             End If
 
                         Catch ex As Exception

@@ -27,18 +27,26 @@ Public Class ДоговорTests
 
     <Fact>
     Public Sub Edit_PrefillsTheRowAndUpdatesIt()
-        Dim файл As String = m_НоваяБД({"2024", "1", "01", "01", "3"}, {"2024", "1", "01", "02", "4"})
+        Dim файл As String = m_НоваяБД({"2024", "1", "01", "00", "6"}, {"2024", "1", "01", "01", "3"}, {"2024", "1", "01", "02", "4"})
         Dim форма As frmАукционы = m_Запуск(файл, "01", "00", "2024", "1")
-        форма.dgv_Лоты.CurrentCell = форма.dgv_Лоты.Rows(1).Cells(0)
+        ' The supervisory district's row opens with its own district chosen
+        форма.dgv_Лоты.CurrentCell = форма.dgv_Лоты.Rows(0).Cells(0)
         Dim договор As frmВводДоговор = m_Договор(форма.btn_Редактирование)
+        Assert.Equal("00", договор.cmbox_Лесничество.SelectedValue)
+        договор.btnClose.PerformClick()
+
+        форма.dgv_Лоты.CurrentCell = форма.dgv_Лоты.Rows(2).Cells(0)
+        договор = m_Договор(форма.btn_Редактирование)
         Assert.Equal("02", договор.cmbox_Лесничество.SelectedValue)
         Assert.Equal({"4", "1", "1", "1", "1", "1"}, {договор.txtbox_колвоДог.Text, договор.txtbox_Площадь.Text, договор.txtbox_Объем1.Text,
                                                       договор.txtbox_Объем2.Text, договор.txtbox_Плата1.Text, договор.txtbox_Плата2.Text})
         договор.txtbox_колвоДог.Text = "5"
         договор.txtbox_Площадь.Text = "2,75"
+        ' Another district chosen in the list: the edited row is still the one updated
+        договор.cmbox_Лесничество.SelectedIndex = 0
         договор.btn_Save.PerformClick()
         Assert.True(форма.Visible)
-        Assert.Equal("01/3/integer/1/real/1/1/1/1;02/5/integer/2,75/real/1/1/1/1", m_Запрос(файл, ЛотыСессии + " ORDER BY 1"))
+        Assert.Equal("00/6/integer/1/real/1/1/1/1;01/3/integer/1/real/1/1/1/1;02/5/integer/2,75/real/1/1/1/1", m_Запрос(файл, ЛотыСессии + " ORDER BY 1"))
         Assert.Equal(5L, форма.dgv_Лоты.CurrentRow.Cells("Договор_Количество").Value)
     End Sub
 
@@ -84,7 +92,7 @@ Public Class ДоговорTests
 
     <Fact>
     Public Sub DistrictList_FollowsTheSessionsDistrict_AndCloseShowsTheMainWindow()
-        For Each сессия As String() In {New String() {"00", "01/02/03/99"}, New String() {"02", "02"}}
+        For Each сессия As String() In {New String() {"00", "01/02/03/00"}, New String() {"02", "02"}}
             Dim форма As frmАукционы = m_Запуск(m_НоваяБД(), "01", сессия(0), "2024", "1")
             Dim договор As frmВводДоговор = m_Договор(форма.btn_Ввод)
             Assert.Equal(сессия(1), String.Join("/", From r As DataRowView In договор.cmbox_Лесничество.Items Select r("КодЛесничества")))
