@@ -29,7 +29,7 @@ Public Class frmВводДоговор
 
 #End Region
 
-    Private Sub frmAddAuktion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmВводДоговор_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Заголовок окна
         Me.Text = Параметры.appProject + Параметры.Version + " - " + IIf(mode_ = "new", "Ввод", "Редактирование")
@@ -77,18 +77,15 @@ Public Class frmВводДоговор
     End Sub
 
     Private Sub btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Save.Click
-        Dim errors As String = ""
-        errors = m_Save()
+        Dim errors As String = m_Save()
         If errors = "" Then
             Me.Close()
         Else
-            MsgBox("В введенных данных ошибка: " + errors + vbNewLine + vbNewLine + "Невозможно сохранить данные!", 48, "Ошибка")
+            MsgBox("В введенных данных ошибка: " + errors + vbNewLine + vbNewLine + "Невозможно сохранить данные!", MsgBoxStyle.Exclamation, "Ошибка")
         End If
     End Sub
 
     Private Function m_Save() As String
-        Dim errors As String = "" ' Переменная возвращаемого значения
-
         ' Every entry here hangs off an Аукционы row fixed at date 1/1/2008 and number '0', with
         ' Лот_Номер 0. sqlInsertAuk, sqlCheckLot and sqlAddLot must use the same pair, and so must
         ' the call to parent_.m_найтиИндекс.
@@ -163,7 +160,7 @@ Public Class frmВводДоговор
                                     oCommand.CommandText = sqlAddLot
                                     ' The same district code fills both КодЛесничестваАук and
                                     ' КодЛесничества. An empty Плата1 is sent as 0.
-                                    m_ЗадатьПараметры(oCommand, Параметры.codeYear, Параметры.codePeriod, Параметры.codeSub, Me.cmbox_Лесничество.SelectedItem(1).ToString, Me.cmbox_Лесничество.SelectedItem(1).ToString, Me.txtbox_колвоДог.Text.ToString, Me.txtbox_Площадь.Text.ToString, Объем, Объем_дров, IIf(Me.txtbox_Плата1.Text.ToString = "", 0, Me.txtbox_Плата1.Text.ToString), Плата_лот_дог)
+                                    m_ЗадатьПараметры(oCommand, Параметры.codeYear, Параметры.codePeriod, Параметры.codeSub, Me.cmbox_Лесничество.SelectedItem(1).ToString, Me.cmbox_Лесничество.SelectedItem(1).ToString, Me.txtbox_колвоДог.Text, Me.txtbox_Площадь.Text, Объем, Объем_дров, IIf(Me.txtbox_Плата1.Text = "", 0, Me.txtbox_Плата1.Text), Плата_лот_дог)
                                 ElseIf mode = "edit" Then
                                     ' обновляем запись в "лоты"
                                     oCommand.CommandText = sqlUpdate
@@ -171,7 +168,7 @@ Public Class frmВводДоговор
                                     ' is aukPer, not codePeriod, so the row updated belongs to the
                                     ' period passed in. The district is aukLes, the edited row's own,
                                     ' whatever the combo shows.
-                                    m_ЗадатьПараметры(oCommand, Me.txtbox_колвоДог.Text.ToString, Me.txtbox_Площадь.Text.ToString, Объем, Объем_дров, IIf(Me.txtbox_Плата1.Text.ToString = "", 0, Me.txtbox_Плата1.Text.ToString), Плата_лот_дог, Параметры.codeYear, Me.aukPer, Параметры.codeSub, Me.aukLes, Me.aukLes)
+                                    m_ЗадатьПараметры(oCommand, Me.txtbox_колвоДог.Text, Me.txtbox_Площадь.Text, Объем, Объем_дров, IIf(Me.txtbox_Плата1.Text = "", 0, Me.txtbox_Плата1.Text), Плата_лот_дог, Параметры.codeYear, Me.aukPer, Параметры.codeSub, Me.aukLes, Me.aukLes)
                                 Else
                                     ' Any mode other than "new" or "edit" stops here without
                                     ' writing.
@@ -190,13 +187,13 @@ Public Class frmВводДоговор
 
                         Catch ex As Exception
                             transaction.Rollback()
-                            Return "Ошибка при обновлении данных: " + vbNewLine + ex.Message.ToString
+                            Return "Ошибка при обновлении данных: " + vbNewLine + ex.Message
                         End Try
                     End Using
 
                     Return ""
                 Catch ex As Exception
-                    Return ex.Message.ToString
+                    Return ex.Message
                 End Try
             End If
         End If
@@ -220,7 +217,7 @@ Public Class frmВводДоговор
     Private Sub txtbox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtbox_колвоДог.KeyPress, txtbox_Объем1.KeyPress, txtbox_Объем2.KeyPress, txtbox_Плата1.KeyPress, txtbox_Плата2.KeyPress, txtbox_Площадь.KeyPress
         ' Asc gives the char code, which is compared against these codes held as strings: 13
         ' Enter, 8 Backspace, and 44 comma. The comma is the only decimal mark that can be typed.
-        Dim check_Key As List(Of String) = New List(Of String) From {CStr(13), CStr(Keys.Back)}
+        Dim check_Key As List(Of String) = New List(Of String) From {CStr(Keys.Enter), CStr(Keys.Back)}
         ' The contract count takes whole numbers only, so it gets no comma.
         If sender.Name <> "txtbox_колвоДог" Then
             check_Key.Add(CStr(44))
